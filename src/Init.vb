@@ -243,7 +243,7 @@ Module Init
 
     End Sub
 
-    Public Sub BankRuptEndOfGame(Winner As Integer, Loser As Integer)
+    Public Sub BankRuptEndOfGame(Optional Winner As Integer = 0, Optional Loser As Integer = 0)
         Dim AantalTerug As Integer = 0
         ' AantalTerug counts the loser's coins in the pot: green when red (0) wins, red otherwise.
         If Winner = 0 Then

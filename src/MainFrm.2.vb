@@ -5,7 +5,7 @@ Partial Public Class MainFrm
 
 #Region "Form Code"
     ' Form is opened
-    Private Sub MainFrm_Load(sender As Object, e As EventArgs)
+    Private Sub MainFrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Store the folders location of all log files
         LogDir = Path.Combine(My.Application.Info.DirectoryPath, "log")
 

@@ -147,7 +147,7 @@ Module MainMod
                         Bankrupt = 1    ' Green Goes bankrupt and pays the other player 
                 End Select
 
-                BankRuptEndOfGame(CurrentPlayer, Bankrupt)
+                BankRuptEndOfGame(1 - Bankrupt, Bankrupt)
 
             End If
             Exit Sub

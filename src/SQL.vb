@@ -288,7 +288,7 @@ Module SQL
             MsgBox("[Get_LogRecord] error " & ex.Message, vbOKOnly + vbExclamation, "Kerala says:")
         End Try
     End Sub
-    Public Function RemoveSaveGame(ByVal SQLCmd As String) As Boolean
+    Public Function RemoveSaveGame(ByVal SQLCmd As String, ByVal ID As Integer) As Boolean
         RemoveSaveGame = False
         Try
             ' Any open connection is closed first, so the delete runs on a freshly opened one.
@@ -297,6 +297,7 @@ Module SQL
             Dim objCmd As SQLiteCommand
             objCmd = Connect.CreateCommand()
             objCmd.CommandText = SQLCmd
+            objCmd.Parameters.AddWithValue("@ID", ID)
             objCmd.ExecuteNonQuery()
             objCmd.Dispose()
             RemoveSaveGame = True
