@@ -86,6 +86,12 @@ Partial Public Class MainFrm
             stick3.Image = graphics.stick_front.Image
             stick4.Image = graphics.stick_front.Image
             stick5.Image = graphics.stick_front.Image
+            ' The tags follow the pictures, as in the random branch.
+            stick1.Tag = "1"
+            stick2.Tag = "0"
+            stick3.Tag = "0"
+            stick4.Tag = "0"
+            stick5.Tag = "0"
 
             ' Set score to eagle
             score = 1

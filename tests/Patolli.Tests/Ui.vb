@@ -60,6 +60,11 @@ Friend Module Ui
         Clock.Start()
     End Sub
 
+    ''' <summary>Raises a control's Click event, as a mouse click on it does.</summary>
+    Public Sub ClickOn(Target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>A fresh running game between two human players, red to cast.</summary>
     Public Sub NewGame()
         Initplayers()
