@@ -127,47 +127,47 @@ Public Class Restoregame
 
         MainFrm.txt_info.Text = SaveGameArray(0).TXT_INFO
 
-        ' A stored stick value of 1 shows the back image with Tag "0"; any other value shows the
-        ' front with Tag "1". nr counts the sticks stored as 1 and starts at 0.
+        ' A stored stick value of 1 shows the back image with Tag "1"; any other value shows the
+        ' front with Tag "0". nr counts the sticks stored as 1 and starts at 0.
         If SaveGameArray(0).stick1 = 1 Then
             nr = 1
             MainFrm.stick1.Image = graphics.stick_back.Image
-            MainFrm.stick1.Tag = "0"
+            MainFrm.stick1.Tag = "1"
         Else
             MainFrm.stick1.Image = graphics.stick_front.Image
-            MainFrm.stick1.Tag = "1"
+            MainFrm.stick1.Tag = "0"
         End If
         If SaveGameArray(0).stick2 = 1 Then
             nr = nr + 1
             MainFrm.stick2.Image = graphics.stick_back.Image
-            MainFrm.stick2.Tag = "0"
+            MainFrm.stick2.Tag = "1"
         Else
             MainFrm.stick2.Image = graphics.stick_front.Image
-            MainFrm.stick2.Tag = "1"
+            MainFrm.stick2.Tag = "0"
         End If
         If SaveGameArray(0).stick3 = 1 Then
             nr = nr + 1
             MainFrm.stick3.Image = graphics.stick_back.Image
-            MainFrm.stick3.Tag = "0"
+            MainFrm.stick3.Tag = "1"
         Else
             MainFrm.stick3.Image = graphics.stick_front.Image
-            MainFrm.stick3.Tag = "1"
+            MainFrm.stick3.Tag = "0"
         End If
         If SaveGameArray(0).stick4 = 1 Then
             nr = nr + 1
             MainFrm.stick4.Image = graphics.stick_back.Image
-            MainFrm.stick4.Tag = "0"
+            MainFrm.stick4.Tag = "1"
         Else
             MainFrm.stick4.Image = graphics.stick_front.Image
-            MainFrm.stick4.Tag = "1"
+            MainFrm.stick4.Tag = "0"
         End If
         If SaveGameArray(0).stick5 = 1 Then
             nr = nr + 1
             MainFrm.stick5.Image = graphics.stick_back.Image
-            MainFrm.stick5.Tag = "0"
+            MainFrm.stick5.Tag = "1"
         Else
             MainFrm.stick5.Image = graphics.stick_front.Image
-            MainFrm.stick5.Tag = "1"
+            MainFrm.stick5.Tag = "0"
         End If
 
         ' Five sticks count as 10, so stored values 1,1,1,1,1 give 10, while 1,0,1,1,0 give 3.

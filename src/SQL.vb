@@ -97,6 +97,8 @@ Module SQL
             Dim MySqlCmdv1 As String = "insert into Pawns (INX , GME_ID ,MyBaseLocation, MyCurrentLocation ,MyStartingLocation, MyColor, CanMove, Destination, Destination2, PawnOnDestinationInx, Finished ) VALUES ("
             Dim MySqlCmdv2 As String
             For i As Integer = 0 To Pawns.Length - 1
+                PawnOnDestination = ""
+                PawnOnDestination2 = ""
                 ' Booleans are written as 1 and 0, which Get_Pawns reads back with GetBoolean.
                 If Pawns(i).CanMove = True Then CanMove = 1 Else CanMove = 0
                 If Not (Pawns(i).Destination Is Nothing) Then PawnOnDestination = Pawns(i).Destination.Name
@@ -147,7 +149,7 @@ Module SQL
             Dim MySqlCmdv1 As String = "insert into Player (INX , GME_ID ,myAlias ,myTypeOfPlayer ,myColor ,PlayingDirection ,MyFinishLocation)  VALUES ("
             Dim MySqlCmdv2 As String
             For i As Integer = 0 To PlayerSequence.Length - 1
-
+                MyFinishLocation = ""
                 If Not (PlayerSequence(i).MyFinishLocation Is Nothing) Then MyFinishLocation = PlayerSequence(i).MyFinishLocation.Name
                 ' The alias goes in as a parameter, so a name with a quote cannot break the
                 ' statement. The other values are concatenated.
@@ -331,7 +333,7 @@ Module SQL
             Dim MySqlCmdv2 As String
             For i As Integer = 0 To GeheugenMax
 
-                If Not i = GeheugenMax Then
+                If Not (i = GeheugenMax And LengthDiff >= 1) Then
                     Line = MainFrm.lst_log.Items(i).ToString
                 Else
                     Line = StoreText

@@ -16,6 +16,9 @@ Public Class SaveGame
     Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
         Dim ID As Integer = CInt(txt_game_id.Text)
         Dim Succes As Boolean = False
+        ' Under Mono this open dialog disables MainFrm, and its buttons would then be saved as
+        ' disabled; the end of the dialog enables it anyway.
+        MainFrm.Enabled = True
         Try
             Succes = WriteToSaveGames(ID, txt_description.Text) AndAlso WritePawns(ID) AndAlso WritePlayer(ID) AndAlso WriteTags(ID)
             If Succes Then WriteLogRecord(ID)

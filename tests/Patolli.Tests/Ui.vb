@@ -12,7 +12,7 @@ Friend Module Ui
     Private ReadOnly Worker As Thread = StartWorker()
 
     Private Function StartWorker() As Thread
-        Environment.CurrentDirectory = IO.Path.GetDirectoryName(GetType(Global.Patolli.MainFrm).Assembly.Location)
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         Dim Started As New Thread(Sub()
                                       For Each [Step] As Action In Steps.GetConsumingEnumerable()
                                           [Step]()
@@ -35,27 +35,44 @@ Friend Module Ui
         Dim Done As New ManualResetEventSlim()
         Steps.Add(Sub()
                       Try
+                          ReplyFailure = Nothing
                           If Not App.MainFrm.Visible Then App.MainFrm.Show()
                           Application.DoEvents()
                           Work()
+                          If ReplyFailure IsNot Nothing Then Throw ReplyFailure
                       Catch ex As Exception
                           Failure = ex
                       Finally
+                          Clock?.Dispose()
                           Done.Set()
                       End Try
                   End Sub)
-        If Not Done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI step still running")
+        If Not Done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("UI step still running")
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
-    ''' <summary>Hands the next modal box that opens (a dialog or a MsgBox) to Reply.</summary>
+    Private Clock As System.Windows.Forms.Timer
+    Private ReplyFailure As Exception
+
+    ''' <summary>
+    ''' Hands the next modal box that opens (a dialog or a MsgBox) to Reply. When Reply fails, that
+    ''' box and every later one in the step are closed, and the step fails.
+    ''' </summary>
     Public Sub WhenModal(Reply As Action(Of Form))
-        Dim Clock As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Clock.Tick, Sub()
+        Clock = New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Clock.Tick, Sub(Ticking, e)
                                    Dim Box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(Open) Open.Modal AndAlso Open.Visible)
                                    If Box Is Nothing Then Exit Sub
-                                   Clock.Dispose()
-                                   Reply(Box)
+                                   If ReplyFailure Is Nothing Then
+                                       Try
+                                           Reply(Box)
+                                           CType(Ticking, System.Windows.Forms.Timer).Stop()
+                                           Exit Sub
+                                       Catch ex As Exception
+                                           ReplyFailure = New Exception("Box '" & Box.Text & "': " & ex.Message, ex)
+                                       End Try
+                                   End If
+                                   Box.Close()
                                End Sub
         Clock.Start()
     End Sub
