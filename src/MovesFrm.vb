@@ -19,7 +19,6 @@ Public Class MovesFrm
     End Sub
 
     Private Sub btn_cancel_Click(sender As Object, e As EventArgs) Handles btn_cancel.Click
-        MoveIndex = -1
         Close()
     End Sub
 End Class
