@@ -11,6 +11,7 @@ Public Class RemoveSaveGames
     ''' </summary>
     Private Sub FillList()
         lv.Items.Clear()
+        btn_remove.Enabled = False
         If Connect.State = ConnectionState.Closed Then Connect.Open()
         Dim objCmd As SQLiteCommand = Connect.CreateCommand()
         objCmd.CommandText = "select cast(ID as text), cast(TIMESTAMP as text), DESCRIPTION from SaveGames order by id DESC"

@@ -50,6 +50,7 @@ Partial Class frmAbout
         Me.txt_description.ReadOnly = True
         Me.txt_description.Size = New System.Drawing.Size(360, 80)
         Me.txt_description.TabIndex = 2
+        Me.txt_description.TabStop = False
         '
         'btn_ok
         '

@@ -90,6 +90,7 @@ Public Class SaveTests
                                   Assert.False(.btn_remove.Enabled)
                                   .lv.Items.Cast(Of ListViewItem).Single(Function(Row) Row.Text = Removed.ToString).Selected = True
                                   .btn_remove.PerformClick()
+                                  Assert.False(.btn_remove.Enabled)
                                   Assert.Equal(1, .lv.Items.Cast(Of ListViewItem).Count(Function(Row) Row.Text = Kept.ToString))
                                   Assert.Equal(0, .lv.Items.Cast(Of ListViewItem).Count(Function(Row) Row.Text = Removed.ToString))
                                   .btn_exit.PerformClick()
