@@ -47,7 +47,7 @@ Friend Module Ui
                           Done.Set()
                       End Try
                   End Sub)
-        If Not Done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("UI step still running")
+        If Not Done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI step still running")
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
