@@ -89,8 +89,7 @@ Public Class GameTests
     <Fact>
     Public Sub OnlyAOneBringsPawnsInAndOwnPawnsBlockACell()
         Run(Sub()
-                NewGame()
-                PlayerSequence(0).PlayingDirection = Clockwise
+                RedPlaysFrom()
                 GetPossibleMovesRed(2)
                 Assert.Null(PossibleMoves)
                 GetPossibleMovesRed(1)
