@@ -271,6 +271,11 @@ Public Class Restoregame
 
         Cursor = Cursors.Default
         GameStage = "Running"
+        UserBreaksOffGame = False
+        Waiting4Selection = False
+        MainFrm.StopGame.Enabled = True
+        MainFrm.pb_stop.Enabled = True
+        MainFrm.pb_stop.Image = graphics.pb_stop_enabled.Image
         Dim st As String
         st = "Game Restored, player " & PlayerSequence(CurrentPlayer).myAlias & " continues..."
 

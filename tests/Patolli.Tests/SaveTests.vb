@@ -13,6 +13,18 @@ Public Class SaveTests
         Return CInt(App.SaveGame.txt_game_id.Text)
     End Function
 
+    ''' <summary>Restores a saved game through File > Load Previous Game.</summary>
+    Private Shared Sub RestoreThroughDialog(ID As Integer)
+        WhenModal(Sub(Box)
+                      With CType(Box, Restoregame)
+                          .lv.Items.Cast(Of ListViewItem).Single(Function(Row) Row.Text = ID.ToString).Selected = True
+                          .txt_game_id.Text = ID.ToString
+                          .btn_restore.PerformClick()
+                      End With
+                  End Sub)
+        App.MainFrm.ToolStripMenuItem5.PerformClick()
+    End Sub
+
     Private Shared Function Rows(Table As String, Column As String, ID As Integer) As Integer
         Return CInt(Get_String("select count(*) from " & Table & " where " & Column & " = " & ID))
     End Function
@@ -49,18 +61,27 @@ Public Class SaveTests
 
                 ProcessThrow(0)
                 StopCurrentGame()
-                WhenModal(Sub(Box)
-                              With CType(Box, Restoregame)
-                                  .lv.Items.Cast(Of ListViewItem).Single(Function(Row) Row.Text = ID.ToString).Selected = True
-                                  .txt_game_id.Text = ID.ToString
-                                  .btn_restore.PerformClick()
-                              End With
-                          End Sub)
-                App.MainFrm.ToolStripMenuItem5.PerformClick()
+                RestoreThroughDialog(ID)
                 Assert.Equal("Game Restored, player Player2 continues...", App.MainFrm.lst_log.Items(0))
                 App.MainFrm.lst_log.Items.RemoveAt(0)
                 Assert.Equal(Saved, Snapshot())
                 Assert.Equal("Running", GameStage)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GameRestoredAfterAStopPlaysOn()
+        Run(Sub()
+                NewGame()
+                Dim ID As Integer = SaveThroughDialog("red to cast")
+                ProcessThrow(1)
+                App.MainFrm.StopGame.PerformClick()
+                RestoreThroughDialog(ID)
+                ClickOn(App.MainFrm.btn_cast)
+                Assert.Contains(App.MainFrm.lst_log.Items.Cast(Of String), Function(Line) Line.StartsWith("Player1 threw"))
+                Assert.Equal("Running", GameStage)
+                Assert.DoesNotContain("User has ended this Game", App.MainFrm.lst_log.Items.Cast(Of String))
+                Assert.True(App.MainFrm.StopGame.Enabled)
             End Sub)
     End Sub
 
