@@ -77,4 +77,32 @@ Public Class DialogTests
                 Assert.Equal("Patolli Version " & GetType(MainFrm).Assembly.GetName().Version.ToString, Shown)
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Help > Game Rules in a process of its own, started as "mono Patolli.Tests.exe" from the folder
+    ''' that holds Patolli.exe, as the program is: the rules file is looked for beside the started exe.
+    ''' </summary>
+    Public Shared Sub Main()
+        App.MainFrm.Show()
+        App.MainFrm.ToolStripMenuItem2.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub GameRulesHandsRulesChmBesideTheProgramToTheHelpViewer()
+        Dim Viewer As String = IO.Path.Combine(IO.Path.GetTempPath(), "patolli-help-viewer")
+        IO.File.Delete(Viewer & ".handed")
+        IO.File.WriteAllText(Viewer, "#!/bin/sh" & vbLf & "printf %s ""$1"" > ""$0.new"" && mv ""$0.new"" ""$0.handed""" & vbLf)
+        Process.Start("chmod", "+x " & Viewer).WaitForExit()
+        Dim Child As New ProcessStartInfo("mono", "Patolli.Tests.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
+        Child.EnvironmentVariables("MONO_HELP_VIEWER") = Viewer
+        Process.Start(Child).WaitForExit(60000)
+        Dim Waited As Stopwatch = Stopwatch.StartNew()
+        While Not IO.File.Exists(Viewer & ".handed") AndAlso Waited.Elapsed.TotalSeconds < 30
+            Threading.Thread.Sleep(100)
+        End While
+        Dim Chm As String = IO.File.ReadAllText(Viewer & ".handed")
+        Assert.Equal("Rules.chm", IO.Path.GetFileName(Chm))
+        Assert.True(IO.File.Exists(Chm))
+        Assert.True(IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(Chm), "Patolli.exe")))
+    End Sub
 End Class
