@@ -70,18 +70,21 @@ Module MainMod
             End Select
 
 
-            ' The first pawn must already stand on its start cell here. DetermineDirectionRed and
-            ' DetermineDirectionGreen look it up on c_r01_g31 and c_r31_g01.
+            ' The first pawn goes to its start cell, where DetermineDirectionRed and
+            ' DetermineDirectionGreen look it up on c_r01_g31 and c_r31_g01. In a restored game it
+            ' stands there already.
             SelectedPawn = GetPawnInx(selectionStarter)
-            Pawns(SelectedPawn).CanMove = True
-            pb_src = selectionStarter
-            pb_dst = Pawns(SelectedPawn).MyStartingLocation
-            MoveFromA2B(pb_src, pb_dst)
-            ' MoveFromA2B clears the source Tag and sets no destination Tag, so both are set here
-            ' after the move.
-            pb_src.Tag = ""
-            Pawns(SelectedPawn).MyCurrentLocation = pb_dst
-            pb_dst.Tag = Pawns(SelectedPawn).MyBaseLocation
+            If SelectedPawn <> -1 Then
+                Pawns(SelectedPawn).CanMove = True
+                pb_src = selectionStarter
+                pb_dst = Pawns(SelectedPawn).MyStartingLocation
+                MoveFromA2B(pb_src, pb_dst)
+                ' MoveFromA2B clears the source Tag and sets no destination Tag, so both are set here
+                ' after the move.
+                pb_src.Tag = ""
+                Pawns(SelectedPawn).MyCurrentLocation = pb_dst
+                pb_dst.Tag = Pawns(SelectedPawn).MyBaseLocation
+            End If
 
             If Score = 1 Then
                 Info(PlayerSequence(CurrentPlayer).myAlias & " choose your direction of play" & vbLf & _

@@ -86,6 +86,22 @@ Public Class SaveTests
     End Sub
 
     <Fact>
+    Public Sub GameSavedBeforeTheDirectionMoveRestoresAndTakesIt()
+        Run(Sub()
+                NewGame()
+                With App.MainFrm
+                    .stick1.Tag = "1" : .stick2.Tag = "1" : .stick3.Tag = "1" : .stick4.Tag = "0" : .stick5.Tag = "0"
+                End With
+                ProcessThrow(3)
+                Dim ID As Integer = SaveThroughDialog("red to choose a direction")
+                StopCurrentGame()
+                RestoreThroughDialog(ID)
+                DoBoardDragDrop(GetRedDestination(4), Nothing, GetRedDestination(1), GetRedDestination(4))
+                Assert.Equal(Clockwise, PlayerSequence(0).PlayingDirection)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FailedWriteLeavesNoSavedGame()
         Run(Sub()
                 NewGame()
