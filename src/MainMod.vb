@@ -774,9 +774,9 @@ Module MainMod
 
             Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Red"
-                    ' Cell 1+Score falls in 2-10 and 61-Score falls in 51 or higher for any throw
-                    ' up to 9, so this range separates the two choices.
-                    If Doel_Cell >= 1 And Doel_Cell <= 10 Then
+                    ' Cell 1+Score falls in 2-11 and 61-Score falls in 51 or higher for any throw
+                    ' (1 to 4 or 10), so this range separates the two choices.
+                    If Doel_Cell >= 1 And Doel_Cell <= 11 Then
                         PlayerSequence(CurrentPlayer).PlayingDirection = "Clockwise"
                         PlayerSequence(CurrentPlayer).MyFinishLocation = MainFrm.c_r60_g30
 
@@ -787,7 +787,7 @@ Module MainMod
                     End If
 
                 Case "Green"
-                    If Doel_Cell >= 1 And Doel_Cell <= 10 Then
+                    If Doel_Cell >= 1 And Doel_Cell <= 11 Then
                         PlayerSequence(CurrentPlayer).PlayingDirection = "Clockwise"
                         PlayerSequence(CurrentPlayer).MyFinishLocation = MainFrm.c_r30_g60
                     Else

@@ -78,9 +78,9 @@ Public Class GameTests
                 Assert.Same(App.MainFrm.c_r02_g32, PlayerSequence(0).MyFinishLocation)
 
                 Assert.Equal(1, CurrentPlayer)
-                ProcessThrow(2)
-                Assert.Equal({"c_r33_g03", "c_r29_g59"}, PossibleMoves.Select(Function(Move) Move.Destination.Name))
-                DoBoardDragDrop(Green(3), Nothing, Green(1), Green(3))
+                ProcessThrow(10)
+                Assert.Equal({"c_r41_g11", "c_r21_g51"}, PossibleMoves.Select(Function(Move) Move.Destination.Name))
+                DoBoardDragDrop(Green(11), Nothing, Green(1), Green(11))
                 Assert.Equal(Clockwise, PlayerSequence(1).PlayingDirection)
                 Assert.Same(App.MainFrm.c_r30_g60, PlayerSequence(1).MyFinishLocation)
             End Sub)
