@@ -42,7 +42,10 @@ Partial Public Class MainFrm
         DiceClickBeingProcessed = True
 
         ' Dice may only be cast if code in not waiting for a user selection
-        If Waiting4Selection = True Then Exit Sub
+        If Waiting4Selection = True Then
+            DiceClickBeingProcessed = False
+            Exit Sub
+        End If
 
         ' Change casting stick such that eagle can be seen
         btn_cast.Image = graphics.pb_cast_disabled.Image

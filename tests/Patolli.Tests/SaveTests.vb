@@ -75,6 +75,8 @@ Public Class SaveTests
                 NewGame()
                 Dim ID As Integer = SaveThroughDialog("red to cast")
                 ProcessThrow(1)
+                ' A cast while the direction move is awaited does nothing, and leaves later casts free.
+                App.MainFrm.btn_cast_Click(Nothing, Nothing)
                 App.MainFrm.StopGame.PerformClick()
                 RestoreThroughDialog(ID)
                 ClickOn(App.MainFrm.btn_cast)
