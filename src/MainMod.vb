@@ -83,7 +83,7 @@ Module MainMod
                 ' after the move.
                 pb_src.Tag = ""
                 Pawns(SelectedPawn).MyCurrentLocation = pb_dst
-                pb_dst.Tag = Pawns(SelectedPawn).MyBaseLocation
+                pb_dst.Tag = Pawns(SelectedPawn).MyBaseLocation.Name
             End If
 
             If Score = 1 Then

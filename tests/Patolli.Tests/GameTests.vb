@@ -73,6 +73,9 @@ Public Class GameTests
                 NewGame()
                 ProcessThrow(3)
                 Assert.Equal({"c_r04_g34", "c_r58_g28"}, PossibleMoves.Select(Function(Move) Move.Destination.Name))
+                ' A right click on the start cell shows its information box.
+                WhenModal(Sub(Box) Box.Close())
+                DoBoardMouseDown(Red(1), New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
                 DoBoardDragDrop(Red(58), Nothing, Red(1), Red(58))
                 Assert.Equal(CounterClockWise, PlayerSequence(0).PlayingDirection)
                 Assert.Same(App.MainFrm.c_r02_g32, PlayerSequence(0).MyFinishLocation)
