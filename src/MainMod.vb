@@ -941,9 +941,13 @@ Module MainMod
             If ownToken.Tag = "Lost" Then Exit For
         Next
 
-        MoveFromA2B(potToken, ownToken)
-        potToken.Tag = "Empty"
-        ownToken.Tag = "Owned"
+        ' Both loops fall through to slot 1 when nothing matches: with no filled pot slot or no
+        ' lost token there is no bonus to move.
+        If potToken.Tag = "Filled" And ownToken.Tag = "Lost" Then
+            MoveFromA2B(potToken, ownToken)
+            potToken.Tag = "Empty"
+            ownToken.Tag = "Owned"
+        End If
 
     End Sub
 

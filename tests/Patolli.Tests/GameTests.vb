@@ -175,6 +175,13 @@ Public Class GameTests
                 Assert.Same(App.MainFrm.red_home1, Pawns(0).MyCurrentLocation)
                 Assert.Equal(0, AanTalCoinsInPot())
                 Assert.Equal(0, AantalRedCoinsInPot())
+
+                ' With no token of its own lost, the finisher takes nothing and green's coin stays.
+                RedPlaysFrom(59)
+                PayPenalty(1)
+                GetPossibleMovesRed(2)
+                DoBoardDragDrop(Red(61), Nothing, Red(59), Red(61))
+                Assert.Equal({1, 1}, {AanTalCoinsInPot(), AantalGreenCoinsInPot()})
             End Sub)
     End Sub
 
