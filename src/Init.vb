@@ -80,7 +80,6 @@ Module Init
     ''' exception inside the Try only ends the animation and is logged in debug runs.
     ''' </summary>
     Public Sub Shoot(ShootingPawn As Integer, Bestemming As PictureBox)
-        If Debugrun = True Then WriteLog("[Shoot] top Bron=" & Pawns(ShootingPawn).MyCurrentLocation.Name & " en dest=" & Bestemming.Name)
         Try
             Dim vx, vy As Single, BestemmingX, BestemmingY As Long
 
@@ -95,6 +94,7 @@ Module Init
             If ShootingPawn = -1 Then
                 Exit Sub
             End If
+            If Debugrun = True Then WriteLog("[Shoot] top Bron=" & Pawns(ShootingPawn).MyCurrentLocation.Name & " en dest=" & Bestemming.Name)
 
             Pawn = Pawns(ShootingPawn).MyCurrentLocation
 
@@ -469,7 +469,7 @@ Module Init
         PlayerSequence(1).myTypeOfPlayer = HumanOpponent
         PlayerSequence(1).myColor = "Green"
         PlayerSequence(1).PlayingDirection = ""
-        PlayerSequence(0).MyFinishLocation = Nothing
+        PlayerSequence(1).MyFinishLocation = Nothing
     End Sub
 
     ''' <summary>

@@ -336,7 +336,7 @@ Partial Public Class MainFrm
         DoBoardDragEnter(sender, e, CType(sender, PictureBox))
     End Sub
     Private Sub c_r00_g61_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r00_g61.DragLeave
-        DoBoardDragLeave(sender, e, (c_r59_g29))
+        DoBoardDragLeave(sender, e, (c_r00_g61))
     End Sub
     Private Sub c_r61_g00_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles c_r61_g00.DragDrop
         DoBoardDragDrop(sender, e, CType(e.Data.GetData(GetType(PictureBox)), PictureBox), CType(sender, PictureBox))
@@ -345,7 +345,7 @@ Partial Public Class MainFrm
         DoBoardDragEnter(sender, e, CType(sender, PictureBox))
     End Sub
     Private Sub c_r61_g00_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r61_g00.DragLeave
-        DoBoardDragLeave(sender, e, (c_r59_g29))
+        DoBoardDragLeave(sender, e, (c_r61_g00))
     End Sub
     ''' <summary>
     ''' These squares use MouseEnter, which is raised once each time the pointer enters a square.

@@ -193,6 +193,8 @@ Public Class Restoregame
         If Succes = False Then
             Cursor = Cursors.Default
             MsgBox("Could not retrieve Player Information, restore not possible")
+            GameStage = "Idle"
+            MainFrm.txt_info.Text = "Game idle"
 
             Exit Sub
         End If
@@ -207,6 +209,8 @@ Public Class Restoregame
         If Succes = False Then
             Cursor = Cursors.Default
             MsgBox("Could not retrieve Pawn Information, restore not possible")
+            GameStage = "Idle"
+            MainFrm.txt_info.Text = "Game idle"
 
             Exit Sub
         End If
@@ -226,6 +230,8 @@ Public Class Restoregame
         If Succes = False Then
             Cursor = Cursors.Default
             MsgBox("Could not retrieve Coin Information, restore not possible")
+            GameStage = "Idle"
+            MainFrm.txt_info.Text = "Game idle"
 
             Exit Sub
         End If

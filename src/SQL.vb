@@ -54,7 +54,7 @@ Module SQL
             If Connect.State = ConnectionState.Open Then Connect.Close()
         Catch ex As Exception
             MsgBox("[GME_SEQ1_NEXTVAL] error: " & ex.Message, vbOKOnly + vbExclamation, "The Game says:")
-            GME_SEQ1_NEXTVAL = -1
+            NextVal = -1
         End Try
 
         Return NextVal
@@ -442,6 +442,8 @@ Module SQL
                 Restoregame.lv.Items.Add(LvSavegames)
 
             End While
+            oReader1.Close()
+            oCmd.Dispose()
 
             ' Filling the detail fields and enabling Restore happens only when at least one save
             ' exists.
