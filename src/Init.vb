@@ -1,5 +1,4 @@
 Imports System.Data.SQLite
-Imports System.Data
 Module Init
     Public Const HumanOpponent As String = "Human Opponent"
     Public Const ComputerOpponent As String = "Computer Opponent"

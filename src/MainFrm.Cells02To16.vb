@@ -1,6 +1,3 @@
-Imports System.Data.SQLite
-Imports System.Math
-
 Partial Public Class MainFrm
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Imports Patolli.MainMod
-
-
 Partial Public Class MainFrm
     Inherits System.Windows.Forms.Form
 

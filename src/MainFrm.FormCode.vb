@@ -1,4 +1,3 @@
-Imports System.Data.SQLite
 Imports System.IO
 Partial Public Class MainFrm
     Inherits System.Windows.Forms.Form
