@@ -106,7 +106,7 @@ Module MainMod
                     DetermineDirectionGreen(Score)
             End Select
 
-            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+            If PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
                 Info(PlayerSequence(CurrentPlayer).myAlias & " makes his move.")
                 ' DetermineDirection* adds 1+Score first and leaves the list unsorted, because
                 ' both entries have equal profit. A computer therefore always picks the clockwise
@@ -156,11 +156,11 @@ Module MainMod
         End If
 
         Select Case PlayerSequence(CurrentPlayer).myTypeOfPlayer
-            Case "Human Opponent"
+            Case HumanOpponent
                 Info(PlayerSequence(CurrentPlayer).myAlias & " please make your move.")
                 MainFrm.move_options.Enabled = True
                 MainFrm.move_options.Image = graphics.moves_enabled.Image
-            Case "Computer Opponent"
+            Case ComputerOpponent
                 Info(PlayerSequence(CurrentPlayer).myAlias & " makes his move.")
                 Dim Source As PictureBox = PossibleMoves(0).Source
                 Dim Destination As PictureBox = PossibleMoves(0).Destination
@@ -367,12 +367,12 @@ Module MainMod
 
 
                 Select Case PlayerSequence(CurrentPlayer).PlayingDirection
-                    Case "Clockwise"
+                    Case Clockwise
                         ' Clockwise play needs an exact throw to reach 61. Any throw that would
                         ' pass 61 is dropped.
                         Waarde_z = Waarde_y + Score
                         If Waarde_z > 61 Then Continue For
-                    Case "CounterClockWise"
+                    Case CounterClockWise
                         ' Counter-clockwise, cell 1 counts as 61. Landing exactly on 1 becomes 61,
                         ' which is the finish. From cell 4, a throw of 3 finishes, while a throw
                         ' of 5 (giving -1) is skipped.
@@ -565,10 +565,10 @@ Module MainMod
                 Waarde_x = 0
 
                 Select Case PlayerSequence(CurrentPlayer).PlayingDirection
-                    Case "Clockwise"
+                    Case Clockwise
                         Waarde_z = Waarde_y + Score
                         If Waarde_z > 61 Then Continue For
-                    Case "CounterClockWise"
+                    Case CounterClockWise
                         If Waarde_y = 1 Then Waarde_y = 61
                         Waarde_z = Waarde_y - Score
                         If Waarde_z < 1 Then Continue For
@@ -776,21 +776,21 @@ Module MainMod
                     ' Cell 1+Score falls in 2-11 and 61-Score falls in 51 or higher for any throw
                     ' (1 to 4 or 10), so this range separates the two choices.
                     If Doel_Cell >= 1 And Doel_Cell <= 11 Then
-                        PlayerSequence(CurrentPlayer).PlayingDirection = "Clockwise"
+                        PlayerSequence(CurrentPlayer).PlayingDirection = Clockwise
                         PlayerSequence(CurrentPlayer).MyFinishLocation = MainFrm.c_r60_g30
 
                     Else
-                        PlayerSequence(CurrentPlayer).PlayingDirection = "CounterClockWise"
+                        PlayerSequence(CurrentPlayer).PlayingDirection = CounterClockWise
                         PlayerSequence(CurrentPlayer).MyFinishLocation = MainFrm.c_r02_g32
 
                     End If
 
                 Case "Green"
                     If Doel_Cell >= 1 And Doel_Cell <= 11 Then
-                        PlayerSequence(CurrentPlayer).PlayingDirection = "Clockwise"
+                        PlayerSequence(CurrentPlayer).PlayingDirection = Clockwise
                         PlayerSequence(CurrentPlayer).MyFinishLocation = MainFrm.c_r30_g60
                     Else
-                        PlayerSequence(CurrentPlayer).PlayingDirection = "CounterClockWise"
+                        PlayerSequence(CurrentPlayer).PlayingDirection = CounterClockWise
                         PlayerSequence(CurrentPlayer).MyFinishLocation = MainFrm.c_r32_g02
                     End If
             End Select
@@ -898,9 +898,9 @@ Module MainMod
 
             log("Same player plays again.")
             Select Case PlayerSequence(CurrentPlayer).myTypeOfPlayer
-                Case "Human Opponent"
+                Case HumanOpponent
                     Info(PlayerSequence(CurrentPlayer).myAlias & " please throw the Sticks.")
-                Case "Computer Opponent"
+                Case ComputerOpponent
                     Info(PlayerSequence(CurrentPlayer).myAlias & " throws the Sticks.")
                     MainFrm.btn_cast_Click(Nothing, Nothing)   ' casting automatically
 
@@ -1365,7 +1365,7 @@ Module MainMod
 
         ' Enkel als compuyer aan de beurt is moet dit gebeuren.
         If GameStage = "Running" And _
-            PlayerSequence(CurrentPlayer).myTypeOfPlayer = "Computer Opponent" Then
+            PlayerSequence(CurrentPlayer).myTypeOfPlayer = ComputerOpponent Then
             ' A computer player's whole turn runs inside this call, through btn_cast_Click, before
             ' SwapPlayers returns.
             MainFrm.btn_cast_Click(Nothing, Nothing)
@@ -1384,20 +1384,20 @@ Module MainMod
         Select Case PlayerSequence(CurrentPlayer).myColor
             Case "Red"
                 Select Case PlayerSequence(CurrentPlayer).PlayingDirection
-                    Case "Clockwise"
+                    Case Clockwise
                         log(PlayerSequence(CurrentPlayer).myAlias & " plays this game ClockWise.")
                         MainFrm.speelrichting.Image = graphics.red_cw.Image
-                    Case "CounterClockWise"
+                    Case CounterClockWise
                         log(PlayerSequence(CurrentPlayer).myAlias & " plays this game CounterClockWise.")
                         MainFrm.speelrichting.Image = graphics.red_ccw.Image
 
                 End Select
             Case "Green"
                 Select Case PlayerSequence(CurrentPlayer).PlayingDirection
-                    Case "Clockwise"
+                    Case Clockwise
                         log(PlayerSequence(CurrentPlayer).myAlias & " plays this game ClockWise.")
                         MainFrm.speelrichting.Image = graphics.green_cw.Image
-                    Case "CounterClockWise"
+                    Case CounterClockWise
                         log(PlayerSequence(CurrentPlayer).myAlias & " plays this game CounterClockWise.")
                         MainFrm.speelrichting.Image = graphics.green_ccw.Image
 

@@ -248,16 +248,16 @@ Public Class Restoregame
             Select Case PlayerSequence(CurrentPlayer).myColor
                 Case "Red"
                     Select Case PlayerSequence(CurrentPlayer).PlayingDirection
-                        Case "Clockwise"
+                        Case Clockwise
                             MainFrm.speelrichting.Image = graphics.red_cw.Image
-                        Case "CounterClockWise"
+                        Case CounterClockWise
                             MainFrm.speelrichting.Image = graphics.red_ccw.Image
                     End Select
                 Case "Green"
                     Select Case PlayerSequence(CurrentPlayer).PlayingDirection
-                        Case "Clockwise"
+                        Case Clockwise
                             MainFrm.speelrichting.Image = graphics.green_cw.Image
-                        Case "CounterClockWise"
+                        Case CounterClockWise
                             MainFrm.speelrichting.Image = graphics.green_ccw.Image
                     End Select
             End Select
@@ -295,9 +295,9 @@ Public Class Restoregame
         If MainFrm.btn_cast.Enabled = True Then
             MainFrm.btn_cast.Image = graphics.pb_cast_enabled.Image
             Select Case PlayerSequence(CurrentPlayer).myTypeOfPlayer
-                Case "Human Opponent"
+                Case HumanOpponent
                     Exit Sub
-                Case "Computer Opponent"
+                Case ComputerOpponent
                     MainFrm.btn_cast_Click(Nothing, Nothing)
                     Exit Sub
             End Select
