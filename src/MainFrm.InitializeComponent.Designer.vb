@@ -14,17 +14,17 @@ Partial Class MainFrm
         FileToolStripMenuItem = New ToolStripMenuItem()
         NewGameToolStripMenuItem = New ToolStripMenuItem()
         StopGame = New ToolStripMenuItem()
-        ToolStripMenuItem1 = New ToolStripSeparator()
-        ToolStripMenuItem4 = New ToolStripMenuItem()
-        ToolStripMenuItem5 = New ToolStripMenuItem()
-        ToolStripMenuItem6 = New ToolStripMenuItem()
+        ToolStripSeparator2 = New ToolStripSeparator()
+        SaveGameToolStripMenuItem = New ToolStripMenuItem()
+        LoadGameToolStripMenuItem = New ToolStripMenuItem()
+        RemoveSavedGameToolStripMenuItem = New ToolStripMenuItem()
         ToolStripSeparator1 = New ToolStripSeparator()
         ExitGameToolStripMenuItem = New ToolStripMenuItem()
         HelpToolStripMenuItem = New ToolStripMenuItem()
-        ToolStripMenuItem2 = New ToolStripMenuItem()
-        ToolStripMenuItem3 = New ToolStripMenuItem()
-        ProfessorFinkelsAgonGameToolStripMenuItem = New ToolStripMenuItem()
-        AboutAgonTheQueensGuardsToolStripMenuItem = New ToolStripMenuItem()
+        GameRulesToolStripMenuItem = New ToolStripMenuItem()
+        AboutFinkelToolStripMenuItem = New ToolStripMenuItem()
+        ProfessorFinkelsPatolliGameToolStripMenuItem = New ToolStripMenuItem()
+        AboutPatolliToolStripMenuItem = New ToolStripMenuItem()
         txt_info = New TextBox()
         Label3 = New Label()
         lbl_score = New Label()
@@ -391,7 +391,7 @@ Partial Class MainFrm
         ' 
         ' FileToolStripMenuItem
         ' 
-        FileToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {NewGameToolStripMenuItem, StopGame, ToolStripMenuItem1, ToolStripMenuItem4, ToolStripMenuItem5, ToolStripMenuItem6, ToolStripSeparator1, ExitGameToolStripMenuItem})
+        FileToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {NewGameToolStripMenuItem, StopGame, ToolStripSeparator2, SaveGameToolStripMenuItem, LoadGameToolStripMenuItem, RemoveSavedGameToolStripMenuItem, ToolStripSeparator1, ExitGameToolStripMenuItem})
         FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         FileToolStripMenuItem.Size = New Size(37, 20)
         FileToolStripMenuItem.Text = "File"
@@ -409,28 +409,28 @@ Partial Class MainFrm
         StopGame.Size = New Size(197, 22)
         StopGame.Text = "Stop Currrent Game"
         ' 
-        ' ToolStripMenuItem1
+        ' ToolStripSeparator2
         ' 
-        ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        ToolStripMenuItem1.Size = New Size(194, 6)
+        ToolStripSeparator2.Name = "ToolStripSeparator2"
+        ToolStripSeparator2.Size = New Size(194, 6)
         ' 
-        ' ToolStripMenuItem4
+        ' SaveGameToolStripMenuItem
         ' 
-        ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        ToolStripMenuItem4.Size = New Size(197, 22)
-        ToolStripMenuItem4.Text = "Save Current Game ..."
+        SaveGameToolStripMenuItem.Name = "SaveGameToolStripMenuItem"
+        SaveGameToolStripMenuItem.Size = New Size(197, 22)
+        SaveGameToolStripMenuItem.Text = "Save Current Game ..."
         ' 
-        ' ToolStripMenuItem5
+        ' LoadGameToolStripMenuItem
         ' 
-        ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        ToolStripMenuItem5.Size = New Size(197, 22)
-        ToolStripMenuItem5.Text = "Load Previous Game ..."
+        LoadGameToolStripMenuItem.Name = "LoadGameToolStripMenuItem"
+        LoadGameToolStripMenuItem.Size = New Size(197, 22)
+        LoadGameToolStripMenuItem.Text = "Load Previous Game ..."
         ' 
-        ' ToolStripMenuItem6
+        ' RemoveSavedGameToolStripMenuItem
         ' 
-        ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        ToolStripMenuItem6.Size = New Size(197, 22)
-        ToolStripMenuItem6.Text = "Remove Saved Game ..."
+        RemoveSavedGameToolStripMenuItem.Name = "RemoveSavedGameToolStripMenuItem"
+        RemoveSavedGameToolStripMenuItem.Size = New Size(197, 22)
+        RemoveSavedGameToolStripMenuItem.Text = "Remove Saved Game ..."
         ' 
         ' ToolStripSeparator1
         ' 
@@ -445,34 +445,34 @@ Partial Class MainFrm
         ' 
         ' HelpToolStripMenuItem
         ' 
-        HelpToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {ToolStripMenuItem2, ToolStripMenuItem3, ProfessorFinkelsAgonGameToolStripMenuItem, AboutAgonTheQueensGuardsToolStripMenuItem})
+        HelpToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {GameRulesToolStripMenuItem, AboutFinkelToolStripMenuItem, ProfessorFinkelsPatolliGameToolStripMenuItem, AboutPatolliToolStripMenuItem})
         HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         HelpToolStripMenuItem.Size = New Size(44, 20)
         HelpToolStripMenuItem.Text = "Help"
         ' 
-        ' ToolStripMenuItem2
+        ' GameRulesToolStripMenuItem
         ' 
-        ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        ToolStripMenuItem2.Size = New Size(279, 22)
-        ToolStripMenuItem2.Text = "Game Rules ..."
+        GameRulesToolStripMenuItem.Name = "GameRulesToolStripMenuItem"
+        GameRulesToolStripMenuItem.Size = New Size(279, 22)
+        GameRulesToolStripMenuItem.Text = "Game Rules ..."
         ' 
-        ' ToolStripMenuItem3
+        ' AboutFinkelToolStripMenuItem
         ' 
-        ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        ToolStripMenuItem3.Size = New Size(279, 22)
-        ToolStripMenuItem3.Text = "About Professor Irving Finkel ..."
+        AboutFinkelToolStripMenuItem.Name = "AboutFinkelToolStripMenuItem"
+        AboutFinkelToolStripMenuItem.Size = New Size(279, 22)
+        AboutFinkelToolStripMenuItem.Text = "About Professor Irving Finkel ..."
         ' 
-        ' ProfessorFinkelsAgonGameToolStripMenuItem
+        ' ProfessorFinkelsPatolliGameToolStripMenuItem
         ' 
-        ProfessorFinkelsAgonGameToolStripMenuItem.Name = "ProfessorFinkelsAgonGameToolStripMenuItem"
-        ProfessorFinkelsAgonGameToolStripMenuItem.Size = New Size(279, 22)
-        ProfessorFinkelsAgonGameToolStripMenuItem.Text = "Professor Finkel's Patolli Game (PDF) ..."
+        ProfessorFinkelsPatolliGameToolStripMenuItem.Name = "ProfessorFinkelsPatolliGameToolStripMenuItem"
+        ProfessorFinkelsPatolliGameToolStripMenuItem.Size = New Size(279, 22)
+        ProfessorFinkelsPatolliGameToolStripMenuItem.Text = "Professor Finkel's Patolli Game (PDF) ..."
         ' 
-        ' AboutAgonTheQueensGuardsToolStripMenuItem
+        ' AboutPatolliToolStripMenuItem
         ' 
-        AboutAgonTheQueensGuardsToolStripMenuItem.Name = "AboutAgonTheQueensGuardsToolStripMenuItem"
-        AboutAgonTheQueensGuardsToolStripMenuItem.Size = New Size(279, 22)
-        AboutAgonTheQueensGuardsToolStripMenuItem.Text = "About Patolli ..."
+        AboutPatolliToolStripMenuItem.Name = "AboutPatolliToolStripMenuItem"
+        AboutPatolliToolStripMenuItem.Size = New Size(279, 22)
+        AboutPatolliToolStripMenuItem.Text = "About Patolli ..."
         ' 
         ' txt_info
         ' 

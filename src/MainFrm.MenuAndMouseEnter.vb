@@ -189,7 +189,7 @@ Partial Public Class MainFrm
         DoBoardMouseEnter(sender, e)
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
+    Private Sub SaveGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveGameToolStripMenuItem.Click
         ' GameStage is compared as plain text. Only the exact value "Running" counts as a game
         ' that can be saved.
         If GameStage <> "Running" Then
@@ -205,7 +205,7 @@ Partial Public Class MainFrm
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
+    Private Sub LoadGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadGameToolStripMenuItem.Click
         ' The confirmation is asked only while a game is running. From any other stage the restore
         ' dialog opens straight away.
         If GameStage = "Running" Then
@@ -255,7 +255,7 @@ Partial Public Class MainFrm
         SetUpNewGame()
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
+    Private Sub RemoveSavedGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RemoveSavedGameToolStripMenuItem.Click
         RemoveSaveGames.ShowDialog()
     End Sub
 
@@ -304,11 +304,11 @@ Partial Public Class MainFrm
         End If
     End Sub
 
-    Private Sub AboutAgonTheQueensGuardsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutAgonTheQueensGuardsToolStripMenuItem.Click
+    Private Sub AboutPatolliToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutPatolliToolStripMenuItem.Click
         frmAbout.ShowDialog()
     End Sub
 
-    Private Sub ProfessorFinkelsAgonGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfessorFinkelsAgonGameToolStripMenuItem.Click
+    Private Sub ProfessorFinkelsPatolliGameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ProfessorFinkelsPatolliGameToolStripMenuItem.Click
         Try
             ' The PDF is looked up in the program's own folder. A missing file shows a message
             ' rather than raising an error.
@@ -324,11 +324,11 @@ Partial Public Class MainFrm
         End Try
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub AboutFinkelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutFinkelToolStripMenuItem.Click
         Finkel.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub GameRulesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GameRulesToolStripMenuItem.Click
         Dim _processPath As String
         ' The help file is expected next to the executable, whose path is the first command-line
         ' argument.

@@ -73,7 +73,7 @@ Public Class DialogTests
                                   .btn_ok.PerformClick()
                               End With
                           End Sub)
-                App.MainFrm.AboutAgonTheQueensGuardsToolStripMenuItem.PerformClick()
+                App.MainFrm.AboutPatolliToolStripMenuItem.PerformClick()
                 Assert.Equal("Patolli Version " & GetType(MainFrm).Assembly.GetName().Version.ToString, Shown)
             End Sub)
     End Sub
@@ -84,7 +84,7 @@ Public Class DialogTests
     ''' </summary>
     Public Shared Sub Main()
         App.MainFrm.Show()
-        App.MainFrm.ToolStripMenuItem2.PerformClick()
+        App.MainFrm.GameRulesToolStripMenuItem.PerformClick()
     End Sub
 
     <Fact>

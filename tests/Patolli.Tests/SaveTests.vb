@@ -9,7 +9,7 @@ Public Class SaveTests
                           .btn_save.PerformClick()
                       End With
                   End Sub)
-        App.MainFrm.ToolStripMenuItem4.PerformClick()
+        App.MainFrm.SaveGameToolStripMenuItem.PerformClick()
         Return CInt(App.SaveGame.txt_game_id.Text)
     End Function
 
@@ -22,7 +22,7 @@ Public Class SaveTests
                           .btn_restore.PerformClick()
                       End With
                   End Sub)
-        App.MainFrm.ToolStripMenuItem5.PerformClick()
+        App.MainFrm.LoadGameToolStripMenuItem.PerformClick()
     End Sub
 
     Private Shared Function Rows(Table As String, Column As String, ID As Integer) As Integer
@@ -135,7 +135,7 @@ Public Class SaveTests
                                   .btn_exit.PerformClick()
                               End With
                           End Sub)
-                App.MainFrm.ToolStripMenuItem6.PerformClick()
+                App.MainFrm.RemoveSavedGameToolStripMenuItem.PerformClick()
                 Assert.Equal({0, 0, 0, 0, 0}, {Rows("SaveGames", "ID", Removed), Rows("Pawns", "GME_ID", Removed), Rows("Player", "GME_ID", Removed), Rows("Tags", "GME_ID", Removed), Rows("Logrecord", "MHN_ID", Removed)})
                 Assert.Equal({1, 12, 2, 80}, {Rows("SaveGames", "ID", Kept), Rows("Pawns", "GME_ID", Kept), Rows("Player", "GME_ID", Kept), Rows("Tags", "GME_ID", Kept)})
             End Sub)
