@@ -16,8 +16,7 @@ Partial Public Class MainFrm
         ' passed. The field is used instead of sender. This matches sender only because this
         ' Handles clause names a single control. Adding another control to the clause would still
         ' pass c_r57_g27.
-        Dim a As PictureBox = c_r57_g27
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r57_g27))
     End Sub
     ''' <summary>
     ''' Mouse events pass only sender and e, so the shared logic can tell squares apart only through
@@ -51,8 +50,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_48_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r48_g18.DragLeave
-        Dim a As PictureBox = c_r48_g18
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r48_g18))
     End Sub
     Private Sub c_60_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r60_g30.MouseUp
         DoBoardMouseUp(sender, e)
@@ -76,8 +74,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_60_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r60_g30.DragLeave
-        Dim a As PictureBox = c_r60_g30
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r60_g30))
     End Sub
     Private Sub c_47_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r47_g17.MouseUp
         DoBoardMouseUp(sender, e)
@@ -101,8 +98,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_47_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r47_g17.DragLeave
-        Dim a As PictureBox = c_r47_g17
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r47_g17))
     End Sub
     Private Sub c_59_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r59_g29.MouseUp
         DoBoardMouseUp(sender, e)
@@ -126,8 +122,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_59_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r59_g29.DragLeave
-        Dim a As PictureBox = c_r59_g29
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r59_g29))
     End Sub
     Private Sub c_30_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r30_g60.MouseUp
         DoBoardMouseUp(sender, e)
@@ -138,8 +133,7 @@ Partial Public Class MainFrm
     End Sub
     Private Sub c_30_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles c_r30_g60.DragDrop
         Dim a As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        ' VB identifiers are case-insensitive, so SENDER is the same parameter as sender.
-        Dim c As PictureBox = CType(SENDER, PictureBox)
+        Dim c As PictureBox = CType(sender, PictureBox)
         DoBoardDragDrop(sender, e, a, c)
     End Sub
     Private Sub c_30_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r30_g60.MouseMove
@@ -152,8 +146,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_30_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r30_g60.DragLeave
-        Dim a As PictureBox = c_r30_g60
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r30_g60))
     End Sub
     Private Sub c_18_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r18_g48.MouseUp
         DoBoardMouseUp(sender, e)
@@ -177,8 +170,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_18_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r18_g48.DragLeave
-        Dim a As PictureBox = c_r18_g48
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r18_g48))
     End Sub
     Private Sub c_29_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r29_g59.MouseUp
         DoBoardMouseUp(sender, e)
@@ -202,8 +194,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_29_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r29_g59.DragLeave
-        Dim a As PictureBox = c_r29_g59
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r29_g59))
     End Sub
     Private Sub c_17_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r17_g47.MouseUp
         DoBoardMouseUp(sender, e)
@@ -227,8 +218,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_17_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r17_g47.DragLeave
-        Dim a As PictureBox = c_r17_g47
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r17_g47))
     End Sub
     Private Sub c_28_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r28_g58.MouseUp
         DoBoardMouseUp(sender, e)
@@ -252,8 +242,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_28_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r28_g58.DragLeave
-        Dim a As PictureBox = c_r28_g58
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r28_g58))
     End Sub
     Private Sub c_19_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r19_g49.MouseUp
         DoBoardMouseUp(sender, e)
@@ -277,8 +266,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_19_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r19_g49.DragLeave
-        Dim a As PictureBox = c_r19_g49
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r19_g49))
     End Sub
     Private Sub c_27_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r27_g57.MouseUp
         DoBoardMouseUp(sender, e)
@@ -302,8 +290,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_27_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r27_g57.DragLeave
-        Dim a As PictureBox = c_r27_g57
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r27_g57))
     End Sub
     Private Sub c_21_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r21_g51.MouseUp
         DoBoardMouseUp(sender, e)
@@ -327,8 +314,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_21_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r21_g51.DragLeave
-        Dim a As PictureBox = c_r21_g51
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r21_g51))
     End Sub
     Private Sub c_26_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r26_g56.MouseUp
         DoBoardMouseUp(sender, e)
@@ -352,8 +338,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_26_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r26_g56.DragLeave
-        Dim a As PictureBox = c_r26_g56
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r26_g56))
     End Sub
     Private Sub c_20_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r20_g50.MouseUp
         DoBoardMouseUp(sender, e)
@@ -377,8 +362,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_20_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r20_g50.DragLeave
-        Dim a As PictureBox = c_r20_g50
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r20_g50))
     End Sub
     Private Sub c_25_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r25_g55.MouseUp
         DoBoardMouseUp(sender, e)
@@ -402,8 +386,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_25_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r25_g55.DragLeave
-        Dim a As PictureBox = c_r25_g55
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r25_g55))
     End Sub
     Private Sub c_23_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r23_g53.MouseUp
         DoBoardMouseUp(sender, e)
@@ -427,8 +410,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_23_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r23_g53.DragLeave
-        Dim a As PictureBox = c_r23_g53
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r23_g53))
     End Sub
     Private Sub c_24_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r24_g54.MouseUp
         DoBoardMouseUp(sender, e)
@@ -452,8 +434,7 @@ Partial Public Class MainFrm
         DoBoardMouseLeave(sender, e)
     End Sub
     Private Sub c_24_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r24_g54.DragLeave
-        Dim a As PictureBox = c_r24_g54
-        DoBoardDragLeave(sender, e, a)
+        DoBoardDragLeave(sender, e, (c_r24_g54))
     End Sub
     Private Sub c_22_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c_r22_g52.MouseUp
         DoBoardMouseUp(sender, e)

@@ -389,8 +389,7 @@ Partial Public Class MainFrm
     ''' </summary>
     Private Sub c_32_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r32_g02.DragLeave
         ' ****************************************************** BOARD DRAGLEAVE ********************************************************************
-        Dim BoardCell As PictureBox = c_r32_g02
-        DoBoardDragLeave(sender, e, BoardCell)
+        DoBoardDragLeave(sender, e, (c_r32_g02))
     End Sub
 
     ''' <summary>
@@ -435,8 +434,7 @@ Partial Public Class MainFrm
     ''' </summary>
     Private Sub c_45_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r45_g15.DragLeave
         ' ****************************************************** BOARD DRAGLEAVE ********************************************************************
-        Dim BoardCell As PictureBox = c_r45_g15
-        DoBoardDragLeave(sender, e, BoardCell)
+        DoBoardDragLeave(sender, e, (c_r45_g15))
     End Sub
 
     Private Sub c_43_MouseUp(sender As Object, e As MouseEventArgs) Handles c_r43_g13.MouseUp
@@ -478,8 +476,7 @@ Partial Public Class MainFrm
     ''' </summary>
     Private Sub c_43_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r43_g13.DragLeave
         ' ****************************************************** BOARD DRAGLEAVE ********************************************************************
-        Dim BoardCell As PictureBox = c_r43_g13
-        DoBoardDragLeave(sender, e, BoardCell)
+        DoBoardDragLeave(sender, e, (c_r43_g13))
     End Sub
 
     Private Sub c_33_MouseUp(sender As Object, e As MouseEventArgs) Handles c_r33_g03.MouseUp
@@ -517,8 +514,7 @@ Partial Public Class MainFrm
 
     Private Sub c_33_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r33_g03.DragLeave
         ' ****************************************************** BOARD DRAGLEAVE ********************************************************************
-        Dim BoardCell As PictureBox = c_r33_g03
-        DoBoardDragLeave(sender, e, BoardCell)
+        DoBoardDragLeave(sender, e, (c_r33_g03))
     End Sub
 
     Private Sub c_34_MouseUp(sender As Object, e As MouseEventArgs) Handles c_r34_g04.MouseUp
@@ -556,8 +552,7 @@ Partial Public Class MainFrm
 
     Private Sub c_34_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r34_g04.DragLeave
         ' ****************************************************** BOARD DRAGLEAVE ********************************************************************
-        Dim BoardCell As PictureBox = c_r34_g04
-        DoBoardDragLeave(sender, e, BoardCell)
+        DoBoardDragLeave(sender, e, (c_r34_g04))
     End Sub
 
     Private Sub c_44_MouseUp(sender As Object, e As MouseEventArgs) Handles c_r44_g14.MouseUp
@@ -595,8 +590,7 @@ Partial Public Class MainFrm
 
     Private Sub c_44_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles c_r44_g14.DragLeave
         ' ****************************************************** BOARD DRAGLEAVE ********************************************************************
-        Dim BoardCell As PictureBox = c_r44_g14
-        DoBoardDragLeave(sender, e, BoardCell)
+        DoBoardDragLeave(sender, e, (c_r44_g14))
     End Sub
 
 
