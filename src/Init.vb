@@ -13,7 +13,7 @@ Module Init
     Public PlayerSequence(1) As PlayerSequenceRecord
     Public MoveIndex As Integer = -1
     Public PossibleMoves() As PossibleMovesRecord
-    Public MaxLogrecords2Store = CInt(200)
+    Public MaxLogrecords2Store As Integer = 200
     Public GameStage As String = "Idle"
     Public CurrentPlayer As Integer = 0
     Public CellPopulationColor As String = "none"
@@ -22,7 +22,7 @@ Module Init
     Public CancelWasPressed As Boolean
     Public Waiting4Selection As Boolean = False
     Public Debugrun As Boolean = False
-    Public UserBreaksOffGame = CBool(False)
+    Public UserBreaksOffGame As Boolean = False
     Public LogDir As String = ""
     Public DebugLogFile As String = ""
     Public SaveGameArray(0) As SavegamesRecord
@@ -198,7 +198,7 @@ Module Init
         MainFrm.StopGame.Enabled = True
         MainFrm.pb_stop.Enabled = True
         MainFrm.pb_stop.Image = graphics.pb_stop_enabled.Image
-        UserBreaksOffGame = CBool(False)
+        UserBreaksOffGame = False
         MainFrm.btn_cast.Enabled = True
         MainFrm.btn_cast.Image = graphics.pb_cast_enabled.Image
         ' Must be Running before a computer player's cast is triggered below.
@@ -229,11 +229,11 @@ Module Init
         End Select
 
         For i As Integer = 1 To AantalLostokenInPot
-            Source = TryCast(MainFrm.Controls("Pot" + (Microsoft.VisualBasic.Right("0" & i.ToString, 2))), Global.System.Windows.Forms.PictureBox)
+            Source = TryCast(MainFrm.Controls("Pot" + (Right("0" & i.ToString, 2))), PictureBox)
             If Winner = 0 Then
-                destination = CType(GetRedLostToken(), PictureBox)
+                destination = GetRedLostToken()
             Else
-                destination = CType(GetGreenLostToken(), PictureBox)
+                destination = GetGreenLostToken()
             End If
             MoveFromA2B(Source, destination, False)
             Source.Tag = "Empty"
@@ -307,7 +307,7 @@ Module Init
     Public Function AanTalCoinsInPot() As Integer
         Dim cnt As Integer = 0
         For i As Integer = 1 To 40
-            If TryCast(MainFrm.Controls("pot" & Microsoft.VisualBasic.Right("0" & i.ToString, 2)), Global.System.Windows.Forms.PictureBox).Tag = "Filled" Then
+            If TryCast(MainFrm.Controls("pot" & Right("0" & i.ToString, 2)), PictureBox).Tag = "Filled" Then
                 cnt = cnt + 1
             End If
         Next i
@@ -321,7 +321,7 @@ Module Init
     Public Function AantalRedCoinsInPot() As Integer
         Dim cnt As Integer = 0
         For i As Integer = 1 To 20
-            If TryCast(MainFrm.Controls("red_token" & Microsoft.VisualBasic.Right("0" & i.ToString, 2)), Global.System.Windows.Forms.PictureBox).Tag = "Lost" Then
+            If TryCast(MainFrm.Controls("red_token" & Right("0" & i.ToString, 2)), PictureBox).Tag = "Lost" Then
                 cnt = cnt + 1
             End If
         Next i
@@ -331,7 +331,7 @@ Module Init
     Public Function AantalGreenCoinsInPot() As Integer
         Dim cnt As Integer = 0
         For i As Integer = 1 To 20
-            If TryCast(MainFrm.Controls("green_token" & Microsoft.VisualBasic.Right("0" & i.ToString, 2)), Global.System.Windows.Forms.PictureBox).Tag = "Lost" Then
+            If TryCast(MainFrm.Controls("green_token" & Right("0" & i.ToString, 2)), PictureBox).Tag = "Lost" Then
                 cnt = cnt + 1
             End If
         Next i
@@ -357,17 +357,17 @@ Module Init
         MainFrm.move_options.Image = graphics.moves_disabled.Image
 
         For i As Integer = 1 To 40
-            Pot = TryCast(MainFrm.Controls("pot" & Microsoft.VisualBasic.Right("0" & i.ToString, 2)), Global.System.Windows.Forms.PictureBox)
+            Pot = TryCast(MainFrm.Controls("pot" & Right("0" & i.ToString, 2)), PictureBox)
             Pot.Image = Nothing
             Pot.Tag = "Empty"
         Next i
 
         For i As Integer = 1 To 20
-            RedToken = TryCast(MainFrm.Controls("red_token" & Microsoft.VisualBasic.Right("0" & i.ToString, 2)), Global.System.Windows.Forms.PictureBox)
-            RedToken.Image = CType(graphics.token.Image, Image)
+            RedToken = TryCast(MainFrm.Controls("red_token" & Right("0" & i.ToString, 2)), PictureBox)
+            RedToken.Image = graphics.token.Image
             RedToken.Tag = "Owned"
-            GreenToken = TryCast(MainFrm.Controls("green_token" & Microsoft.VisualBasic.Right("0" & i.ToString, 2)), Global.System.Windows.Forms.PictureBox)
-            GreenToken.Image = CType(graphics.token.Image, Image)
+            GreenToken = TryCast(MainFrm.Controls("green_token" & Right("0" & i.ToString, 2)), PictureBox)
+            GreenToken.Image = graphics.token.Image
             GreenToken.Tag = "Owned"
         Next i
 
@@ -382,12 +382,12 @@ Module Init
         Next
 
         For i As Integer = 1 To 6
-            TryCast(MainFrm.Controls("red_home" & i.ToString), Global.System.Windows.Forms.PictureBox).Image = graphics.pb_red.Image
+            TryCast(MainFrm.Controls("red_home" & i.ToString), PictureBox).Image = graphics.pb_red.Image
         Next i
 
 
         For i As Integer = 1 To 6
-            TryCast(MainFrm.Controls("green_home" & i.ToString), Global.System.Windows.Forms.PictureBox).Image = graphics.pb_green.Image
+            TryCast(MainFrm.Controls("green_home" & i.ToString), PictureBox).Image = graphics.pb_green.Image
         Next i
 
         ' Runs after the home boxes are repainted, and sets their tags.
@@ -403,7 +403,7 @@ Module Init
     Sub InitPawns()
         For Cnt = 0 To 5
             ' A cell name carries both numberings: c_r01_g31 is red's cell 1 and green's cell 31.
-            Pawns(Cnt).MyStartingLocation = CType(MainFrm.c_r01_g31, PictureBox)
+            Pawns(Cnt).MyStartingLocation = MainFrm.c_r01_g31
             Pawns(Cnt).MyColor = "Red"
             Pawns(Cnt).CanMove = False
             Pawns(Cnt).Destination = Nothing
@@ -412,46 +412,46 @@ Module Init
             Pawns(Cnt).Finished = False
             ' & binds looser than +, so Cnt + 1.ToString is added as numbers. With Cnt = 0 this
             ' gives "red_home1". Each home box's tag is set to its own name.
-            TryCast(MainFrm.Controls("red_home" & Cnt + 1.ToString), Global.System.Windows.Forms.PictureBox).Tag = TryCast(MainFrm.Controls("red_home" & Cnt + 1.ToString), Global.System.Windows.Forms.PictureBox).Name
+            TryCast(MainFrm.Controls("red_home" & Cnt + 1.ToString), PictureBox).Tag = TryCast(MainFrm.Controls("red_home" & Cnt + 1.ToString), PictureBox).Name
         Next
 
-        Pawns(0).MyBaseLocation = CType(MainFrm.red_home1, PictureBox)
-        Pawns(0).MyCurrentLocation = CType(MainFrm.red_home1, PictureBox)
-        Pawns(1).MyBaseLocation = CType(MainFrm.red_home2, PictureBox)
-        Pawns(1).MyCurrentLocation = CType(MainFrm.red_home2, PictureBox)
-        Pawns(2).MyBaseLocation = CType(MainFrm.red_home3, PictureBox)
-        Pawns(2).MyCurrentLocation = CType(MainFrm.red_home3, PictureBox)
-        Pawns(3).MyBaseLocation = CType(MainFrm.red_home4, PictureBox)
-        Pawns(3).MyCurrentLocation = CType(MainFrm.red_home4, PictureBox)
-        Pawns(4).MyBaseLocation = CType(MainFrm.red_home5, PictureBox)
-        Pawns(4).MyCurrentLocation = CType(MainFrm.red_home5, PictureBox)
-        Pawns(5).MyBaseLocation = CType(MainFrm.red_home6, PictureBox)
-        Pawns(5).MyCurrentLocation = CType(MainFrm.red_home6, PictureBox)
+        Pawns(0).MyBaseLocation = MainFrm.red_home1
+        Pawns(0).MyCurrentLocation = MainFrm.red_home1
+        Pawns(1).MyBaseLocation = MainFrm.red_home2
+        Pawns(1).MyCurrentLocation = MainFrm.red_home2
+        Pawns(2).MyBaseLocation = MainFrm.red_home3
+        Pawns(2).MyCurrentLocation = MainFrm.red_home3
+        Pawns(3).MyBaseLocation = MainFrm.red_home4
+        Pawns(3).MyCurrentLocation = MainFrm.red_home4
+        Pawns(4).MyBaseLocation = MainFrm.red_home5
+        Pawns(4).MyCurrentLocation = MainFrm.red_home5
+        Pawns(5).MyBaseLocation = MainFrm.red_home6
+        Pawns(5).MyCurrentLocation = MainFrm.red_home6
 
         For Cnt = 6 To 11
-            Pawns(Cnt).myStartingLocation = CType(MainFrm.c_r31_g01, PictureBox)
-            Pawns(Cnt).myColor = "Green"
-            Pawns(Cnt).canMove = False
-            Pawns(Cnt).destination = Nothing
-            Pawns(Cnt).destination2 = Nothing
-            Pawns(Cnt).pawnOnDestinationInx = -1
+            Pawns(Cnt).MyStartingLocation = MainFrm.c_r31_g01
+            Pawns(Cnt).MyColor = "Green"
+            Pawns(Cnt).CanMove = False
+            Pawns(Cnt).Destination = Nothing
+            Pawns(Cnt).Destination2 = Nothing
+            Pawns(Cnt).PawnOnDestinationInx = -1
             Pawns(Cnt).Finished = False
             ' As above, Cnt - 5.ToString is numeric: Cnt = 6 gives "green_home1".
-            TryCast(MainFrm.Controls("green_home" & Cnt - 5.ToString), Global.System.Windows.Forms.PictureBox).Tag = TryCast(MainFrm.Controls("green_home" & Cnt - 5.ToString), Global.System.Windows.Forms.PictureBox).Name
+            TryCast(MainFrm.Controls("green_home" & Cnt - 5.ToString), PictureBox).Tag = TryCast(MainFrm.Controls("green_home" & Cnt - 5.ToString), PictureBox).Name
         Next
 
-        Pawns(6).MyBaseLocation = CType(MainFrm.green_home1, PictureBox)
-        Pawns(6).MyCurrentLocation = CType(MainFrm.green_home1, PictureBox)
-        Pawns(7).MyBaseLocation = CType(MainFrm.green_home2, PictureBox)
-        Pawns(7).MyCurrentLocation = CType(MainFrm.green_home2, PictureBox)
-        Pawns(8).MyBaseLocation = CType(MainFrm.green_home3, PictureBox)
-        Pawns(8).MyCurrentLocation = CType(MainFrm.green_home3, PictureBox)
-        Pawns(9).MyBaseLocation = CType(MainFrm.green_home4, PictureBox)
-        Pawns(9).MyCurrentLocation = CType(MainFrm.green_home4, PictureBox)
-        Pawns(10).MyBaseLocation = CType(MainFrm.green_home5, PictureBox)
-        Pawns(10).MyCurrentLocation = CType(MainFrm.green_home5, PictureBox)
-        Pawns(11).MyBaseLocation = CType(MainFrm.green_home6, PictureBox)
-        Pawns(11).MyCurrentLocation = CType(MainFrm.green_home6, PictureBox)
+        Pawns(6).MyBaseLocation = MainFrm.green_home1
+        Pawns(6).MyCurrentLocation = MainFrm.green_home1
+        Pawns(7).MyBaseLocation = MainFrm.green_home2
+        Pawns(7).MyCurrentLocation = MainFrm.green_home2
+        Pawns(8).MyBaseLocation = MainFrm.green_home3
+        Pawns(8).MyCurrentLocation = MainFrm.green_home3
+        Pawns(9).MyBaseLocation = MainFrm.green_home4
+        Pawns(9).MyCurrentLocation = MainFrm.green_home4
+        Pawns(10).MyBaseLocation = MainFrm.green_home5
+        Pawns(10).MyCurrentLocation = MainFrm.green_home5
+        Pawns(11).MyBaseLocation = MainFrm.green_home6
+        Pawns(11).MyCurrentLocation = MainFrm.green_home6
 
     End Sub
 
@@ -513,7 +513,7 @@ Module Init
         Dim BestemmingGefiltered As String
         ' Right(..., 2) keeps only two digits. 7 gives "c_r07", but 105 would give "c_r05".
         ' Nothing is returned when no cell matches.
-        BestemmingGefiltered = "c_r" & Microsoft.VisualBasic.Right("0" & BestemmingNummer.ToString, 2)
+        BestemmingGefiltered = "c_r" & Right("0" & BestemmingNummer.ToString, 2)
 
         For Each vp In MainFrm.Controls.OfType(Of System.Windows.Forms.PictureBox)
             If Left(vp.Name, 5) = BestemmingGefiltered Then
@@ -531,7 +531,7 @@ Module Init
         Dim BestemmingGefiltered As String
         ' Green numbers sit at the end of the cell name, so "g07" is matched against its last
         ' three characters.
-        BestemmingGefiltered = "g" & Microsoft.VisualBasic.Right("0" & BestemmingNummer.ToString, 2)
+        BestemmingGefiltered = "g" & Right("0" & BestemmingNummer.ToString, 2)
 
         For Each vp In MainFrm.Controls.OfType(Of System.Windows.Forms.PictureBox)
             If Right(vp.Name, 3) = BestemmingGefiltered Then

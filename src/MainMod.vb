@@ -720,7 +720,7 @@ Module MainMod
         If dest_pawn >= 0 Then
             Shoot(source_pawn, sender)
             MoveFromA2B(sender, Pawns(dest_pawn).MyBaseLocation)
-            sender.tag = ""
+            sender.Tag = ""
             Pawns(dest_pawn).MyCurrentLocation = Pawns(dest_pawn).MyBaseLocation
             Pawns(dest_pawn).MyBaseLocation.Tag = Pawns(dest_pawn).MyBaseLocation.Name
 

@@ -13,7 +13,7 @@ Public Class Restoregame
             Meld("There are no Saved Games in the database.")
 
         Else
-            MELD("Select Row to restore the Saved game")
+            Meld("Select Row to restore the Saved game")
         End If
 
         Cursor = Cursors.Default
@@ -48,7 +48,7 @@ Public Class Restoregame
     ''' DoEvents lets the status text repaint between the restore steps, which otherwise run without
     ''' yielding.
     ''' </summary>
-    Private Sub MELD(txt As String)
+    Private Sub Meld(txt As String)
         lbl_status.Items("status").Text = txt
         Application.DoEvents()
     End Sub
