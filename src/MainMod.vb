@@ -878,7 +878,7 @@ Module MainMod
             MainFrm.StopGame.Enabled = False
             GameStage = "Idle"
             Application.DoEvents()
-            MsgBox(Msg, 1 + 16 + 32)
+            MsgBox(Msg, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question)
             TakeBackOwnCoins(winner)
 
             Exit Sub
@@ -1130,10 +1130,6 @@ Module MainMod
     Public Sub DoBoardDragEnter(ByRef sender As Object, ByRef e As System.Windows.Forms.DragEventArgs, _
           ByVal pb As PictureBox)
 
-        Dim Object1 As PictureBox = CType(sender, PictureBox)
-        Dim kader As PictureBox = MainFrm.focus_kader
-
-
         ' Copy matches the effect allowed in DoDragDrop. Without that match the drop would be
         ' refused.
         e.Effect = DragDropEffects.Copy
@@ -1141,8 +1137,8 @@ Module MainMod
     End Sub
 
     Public Sub DoBoardMouseLeave(ByVal sender As Object, e As System.EventArgs)
-        Dim Object1 As PictureBox = CType(sender, PictureBox)
-        MainFrm.ToolTip.SetToolTip(Object1, "")
+        Dim pb As PictureBox = CType(sender, PictureBox)
+        MainFrm.ToolTip.SetToolTip(pb, "")
     End Sub
 
     Public Sub DoBoardMouseEnter(ByVal sender As Object, e As System.EventArgs)
@@ -1296,9 +1292,9 @@ Module MainMod
         ByVal e As System.Windows.Forms.MouseEventArgs)
 
         If MouseIsDown Then
-            Dim Object1 As PictureBox = CType(sender, PictureBox)
+            Dim pb As PictureBox = CType(sender, PictureBox)
 
-            If IsNothing(Object1.Tag) Then
+            If IsNothing(pb.Tag) Then
                 MouseIsDown = False
                 Exit Sub
             End If
