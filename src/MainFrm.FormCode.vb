@@ -71,11 +71,11 @@ Partial Public Class MainFrm
         ' Check if an eagle is enforced for this cast
         If EnforcerOf1Counter Mod rndNumberRange = ModDivisorRemnant Then
             ' Mock rolling the sticks to create some drama. Do this for 1-25 times.
-            Dim iGenDotsRange4Repetitions As Integer = CInt(Math.Floor((25 * Rnd())) + 1)
+            Dim mockRepetitions As Integer = CInt(Math.Floor((25 * Rnd())) + 1)
 
             ' This loop blocks the UI thread for 0.1 to 2.5 seconds (1 to 25 passes of 100 ms).
             ' Only the DoEvents inside Mock_sticks keeps the sticks repainting meanwhile.
-            For mockCount As Integer = 1 To iGenDotsRange4Repetitions
+            For mockCount As Integer = 1 To mockRepetitions
                 Mock_sticks()
                 Threading.Thread.Sleep(100)
             Next
@@ -108,10 +108,10 @@ Partial Public Class MainFrm
             Randomize()
 
             ' Mock rolling the sticks to create some drama. Do this for 1-25 times.
-            Dim gens As Integer = CInt(Math.Floor((25 * Rnd())) + 1)
+            Dim mockRepetitions As Integer = CInt(Math.Floor((25 * Rnd())) + 1)
 
             ' This is the same drama loop as the forced branch, again 1 to 25 frames of 100 ms.
-            For mockCount As Integer = 1 To gens
+            For mockCount As Integer = 1 To mockRepetitions
                 Mock_sticks()
                 Threading.Thread.Sleep(100)
             Next
