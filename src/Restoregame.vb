@@ -192,7 +192,7 @@ Public Class Restoregame
             Cursor = Cursors.Default
             MsgBox("Could not retrieve Player Information, restore not possible")
             GameStage = "Idle"
-            MainFrm.txt_info.Text = "Game idle"
+            Info("Game idle")
 
             Exit Sub
         End If
@@ -208,7 +208,7 @@ Public Class Restoregame
             Cursor = Cursors.Default
             MsgBox("Could not retrieve Pawn Information, restore not possible")
             GameStage = "Idle"
-            MainFrm.txt_info.Text = "Game idle"
+            Info("Game idle")
 
             Exit Sub
         End If
@@ -216,7 +216,7 @@ Public Class Restoregame
         If Succes = False Then
             MsgBox("Could not retrieve Pawn Information, restore not possible")
             GameStage = "Idle"
-            MainFrm.txt_info.Text = "Game idle"
+            Info("Game idle")
             Exit Sub
         End If
 
@@ -229,7 +229,7 @@ Public Class Restoregame
             Cursor = Cursors.Default
             MsgBox("Could not retrieve Coin Information, restore not possible")
             GameStage = "Idle"
-            MainFrm.txt_info.Text = "Game idle"
+            Info("Game idle")
 
             Exit Sub
         End If
